@@ -877,7 +877,7 @@ Partial Class Form1
         Me.ArcGauge2.BackColor = System.Drawing.Color.Black
         Me.ArcGauge2.BorderColor = System.Drawing.Color.IndianRed
         Me.ArcGauge2.BorderWidth = 4
-        Me.ArcGauge2.ClipMode = SELRETIX.ArcGauge.ArcGauge.GaugeClipMode.BoundsWithAntiAliasing
+        Me.ArcGauge2.ClipMode = SELRETIX.ArcGauge.ArcGauge.GaugeClipMode.Circle
         Me.ArcGauge2.ForeColor = System.Drawing.Color.White
         Me.ArcGauge2.Location = New System.Drawing.Point(107, 107)
         Me.ArcGauge2.Name = "ArcGauge2"
@@ -887,7 +887,7 @@ Partial Class Form1
         Me.ArcGauge2.Range = 20.0!
         Me.ArcGauge2.RedZone = 18.0!
         Me.ArcGauge2.Size = New System.Drawing.Size(147, 143)
-        Me.ArcGauge2.SizeMode = SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode.Pixel
+        Me.ArcGauge2.SizeMode = SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode.Larger
         Me.ArcGauge2.SubTickSize = 50
         Me.ArcGauge2.Sweep = 270.0!
         Me.ArcGauge2.TabIndex = 80
@@ -902,7 +902,7 @@ Partial Class Form1
         Me.ArcGauge1.BorderWidth = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.BRDRWIDE
         Me.ArcGauge1.CenterSize = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.CNTRSIZE
         Me.ArcGauge1.ClipBorder = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.CLIPBRDR
-        Me.ArcGauge1.ClipMode = SELRETIX.ArcGauge.ArcGauge.GaugeClipMode.Bounds
+        Me.ArcGauge1.ClipMode = SELRETIX.ArcGauge.ArcGauge.GaugeClipMode.Circle
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BACKCOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BorderColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BRDRCOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BorderWidth", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BRDRWIDE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
@@ -953,7 +953,7 @@ Partial Class Form1
         Me.ArcGauge1.RedZoneColor = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.REDZCOLR
         Me.ArcGauge1.RedZoneMarker = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.REDZONEM
         Me.ArcGauge1.Size = New System.Drawing.Size(350, 350)
-        Me.ArcGauge1.SizeMode = SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode.Pixel
+        Me.ArcGauge1.SizeMode = SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode.Larger
         Me.ArcGauge1.SubTicks = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SUBTICKS
         Me.ArcGauge1.SubTickSize = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SUBTSIZE
         Me.ArcGauge1.Sweep = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SWEEP

@@ -248,7 +248,7 @@ Public Class Form1
 #Region "Listbox"
 
     ''' <summary>
-    ''' Each custom cap first sets PointerStyle back to Need. Cap path coordinates are in multiples
+    ''' Each custom cap first sets PointerStyle back to Line. Cap path coordinates are in multiples
     ''' of the pointer width times WidthScale.
     ''' </summary>
     Private Sub LstPointerEndCap_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstPointerEndCap.SelectedIndexChanged
@@ -262,7 +262,7 @@ Public Class Form1
         Dim CstmBalloon As System.Drawing.Drawing2D.GraphicsPath
         'custom PointerEndCap
         If lstPointerEndCap.SelectedIndex = 9 Then
-            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Need
+            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             CstmFill = New System.Drawing.Drawing2D.GraphicsPath()
             'Fill
             CstmFill.AddLine(New Point(0, 0), New Point(0, 5))
@@ -282,7 +282,7 @@ Public Class Form1
 
         ElseIf lstPointerEndCap.SelectedIndex = 10 Then
             'Outline
-            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Need
+            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             CstmOutline = New System.Drawing.Drawing2D.GraphicsPath()
             CstmOutline.AddLine(New Point(3, 5), New Point(3, 0))
             CstmOutline.AddLine(New Point(3, 0), New Point(-3, 0))
@@ -301,7 +301,7 @@ Public Class Form1
 
         ElseIf lstPointerEndCap.SelectedIndex = 11 Then
             'Arrow
-            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Need
+            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             CstmArrow = New System.Drawing.Drawing2D.GraphicsPath()
             CstmArrow.AddLine(New Point(0, 60), New Point(5, 3))
             CstmArrow.AddLine(New Point(5, 3), New Point(2, 6))
@@ -324,7 +324,7 @@ Public Class Form1
 
         ElseIf lstPointerEndCap.SelectedIndex = 12 Then
             'Balloon Filled
-            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Need
+            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             CstmBalloon = New Drawing2D.GraphicsPath()
             CstmBalloon.AddLine(New Point(0, -4), New Point(6, 6))
             CstmBalloon.AddLine(New Point(6, 6), New Point(0, 50))
@@ -345,7 +345,7 @@ Public Class Form1
             Next
         Else
             'reset back to default PointerStyleType
-            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Need
+            ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             ' SelectedIndex is -1 when nothing is selected, and Items(-1) would throw.
             If lstPointerEndCap.SelectedIndex >= 0 Then
                 For Each ENUMlnCNST As Drawing2D.LineCap In [Enum].GetValues(GetType(Drawing2D.LineCap))

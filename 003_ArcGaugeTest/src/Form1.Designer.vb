@@ -19,22 +19,22 @@ Partial Class Form1
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.ArcGauge1 = New ArcGauge.ArcGauge2()
+        Me.ArcGauge1 = New SELRETIX.ArcGauge.ArcGauge()
         Me.PropertyGrid1 = New System.Windows.Forms.PropertyGrid()
         Me.SuspendLayout()
         '
         'ArcGauge1
         '
-        Me.ArcGauge1.DispOffs = 0.0!
-        Me.ArcGauge1.RedZoneM = True
+        Me.ArcGauge1.SweepOffset = 0.0!
+        Me.ArcGauge1.RedZoneMarker = True
         Me.ArcGauge1.Location = New System.Drawing.Point(12, 12)
         Me.ArcGauge1.Name = "ArcGauge1"
         Me.ArcGauge1.Range = 200.0!
         Me.ArcGauge1.Size = New System.Drawing.Size(214, 226)
-        Me.ArcGauge1.SweepAngle = 0.0!
+        Me.ArcGauge1.Sweep = 0.0!
         Me.ArcGauge1.TabIndex = 1
         Me.ArcGauge1.Text = "My"
-        Me.ArcGauge1.TextValu = False
+        Me.ArcGauge1.TextValue = False
         Me.ArcGauge1.RedZone = 100.0!
         '
         'PropertyGrid1
@@ -57,7 +57,7 @@ Partial Class Form1
         Me.ResumeLayout(False)
 
     End Sub
-    Private WithEvents ArcGauge1 As ArcGauge.ArcGauge2
+    Private WithEvents ArcGauge1 As SELRETIX.ArcGauge.ArcGauge
     Friend WithEvents PropertyGrid1 As System.Windows.Forms.PropertyGrid
 
 End Class
