@@ -1,6 +1,42 @@
 Partial Class ArcGauge
     Inherits System.Windows.Forms.Control
 
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Starting values are the ones the DefaultValue attributes name, held as the setters hold them.
+        myClipMode = GaugeClipMode.Circle
+        myClipBorder = 10
+        myRange = 100
+        myRangeSign = 1
+        myDecimalPlaces = 1
+        mySweep = 260
+        myTickMarks = 26
+        myTickScale = 1
+        myTickTextFont = New Font("Microsoft Sans Serif", 8.25!)
+        myTicStart = 1
+        myTickEnd = 0.8
+        myTickWidth = 2
+        myTickTextTop = 0.8
+        myCenterSize = 0.4
+        myPointerStart = 0.4
+        myPointerEnd = 0.7
+        myPointerWidth = 2
+        myPointerWidthSign = 1
+        myPointerColor = Color.Orange
+        myTickKColor = Color.Yellow
+        myBorderColor = Color.LightGray
+        myBorderWidth = 5
+        myRedZoneColor = Color.Red
+        PointerPen = New Pen(myPointerColor, myPointerWidth)
+        BorderPen = New Pen(myBorderColor, myBorderWidth)
+        HubBrush = New SolidBrush(myRedZoneColor)
+        ArcBrush = New SolidBrush(myPointerColor)
+    End Sub
+
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
             If (Not (components Is Nothing)) Then
