@@ -121,7 +121,7 @@ Public Class Form1
     Private Sub ArcGauge1_RedZoneLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArcGauge1.RedZoneLeave
         chkRMarker.BackColor = SystemColors.Control
     End Sub
-    Private Sub ArcGauge1_RedZoneEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ArcGauge1_RedZoneEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArcGauge1.RedZoneEnter
         chkRMarker.BackColor = ArcGauge1.RedZoneColor
     End Sub
 
