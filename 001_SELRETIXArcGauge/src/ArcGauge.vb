@@ -116,11 +116,13 @@ Imports System.ComponentModel
                 ClipPath.AddPie(New Rectangle(0, 0, Shorter, Shorter), 270 - tDeg / 2, tDeg)
                 MyReg = New Region(ClipPath)
                 ' Point 0 of a pie path is the centre, so point 1 is where the arc starts and
-                ' the last point is where it ends.
+                ' the last point that is not the centre again (as Mono adds) is where it ends.
+                Dim ArcEnd As Integer = ClipPath.PointCount - 1
+                If ClipPath.PathPoints(ArcEnd) = ClipPath.PathPoints(0) Then ArcEnd -= 1
                 X1 = ClipPath.PathPoints(1).X
-                XEnd = ClipPath.PathPoints(ClipPath.PathPoints.Length - 1).X
+                XEnd = ClipPath.PathPoints(ArcEnd).X
                 Y1 = ClipPath.PathPoints(1).Y
-                YEnd = ClipPath.PathPoints(ClipPath.PathPoints.Length - 1).Y
+                YEnd = ClipPath.PathPoints(ArcEnd).Y
                 ' Beyond a full circle the arc end points no longer mark the lowest edge, so
                 ' this forces the last branch below.
                 If tDeg > 360 Then Y1 = Shorter
@@ -177,10 +179,12 @@ Imports System.ComponentModel
                 ClipPath.AddPie(New Rectangle(0, 0, Shorter, Shorter), 270 - tDeg / 2, tDeg)
                 ClipPath.CloseFigure()
                 MyReg = New Region(ClipPath)
+                Dim ArcEnd As Integer = ClipPath.PointCount - 1
+                If ClipPath.PathPoints(ArcEnd) = ClipPath.PathPoints(0) Then ArcEnd -= 1
                 X1 = ClipPath.PathPoints(1).X
-                XEnd = ClipPath.PathPoints(ClipPath.PathPoints.Length - 1).X
+                XEnd = ClipPath.PathPoints(ArcEnd).X
                 Y1 = ClipPath.PathPoints(1).Y
-                YEnd = ClipPath.PathPoints(ClipPath.PathPoints.Length - 1).Y
+                YEnd = ClipPath.PathPoints(ArcEnd).Y
                 ' When this test holds, two triangles run from each arc end through the centre
                 ' to a point ClipBorder percent of the radius below it. This gives the sector
                 ' a pointed base, and the border follows those edges.
@@ -913,7 +917,7 @@ Imports System.ComponentModel
                 myBorderColor = Value
                 BorderPen.Color = Value
                 NotifyPropertyChanged("BorderColor")
-                Me.Invalidate()
+                Me.Refresh()
             End If
         End Set
     End Property
@@ -1042,7 +1046,7 @@ Imports System.ComponentModel
             If myTextValue <> Value Then
                 myTextValue = Value
                 NotifyPropertyChanged("TextValue")
-                Me.Invalidate()
+                Me.Refresh()
             End If
         End Set
     End Property
