@@ -28,17 +28,27 @@ Module Ui
         Return done()
     End Function
 
-    ''' <summary>Clicks the button, answering the modal dialog it opens with answer.</summary>
-    Sub ClickAnswering(button As Button, answer As Action(Of Form))
+    ''' <summary>Clicks the button, answering each modal dialog it opens with the next answer.</summary>
+    Sub ClickAnswering(button As Button, ParamArray answers() As Action(Of Form))
+        Dim Answered As New List(Of Form)
+        Dim Failure As Exception = Nothing
         Dim Poll As New Timer With {.Interval = 100}
         AddHandler Poll.Tick, Sub()
-                                  Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                                  Dim Dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso Not Answered.Contains(f))
                                   If Dialog Is Nothing Then Return
-                                  Poll.Dispose()
-                                  answer(Dialog)
+                                  Answered.Add(Dialog)
+                                  If Answered.Count = answers.Length Then Poll.Dispose()
+                                  Try
+                                      answers(Answered.Count - 1)(Dialog)
+                                  Catch ex As Exception
+                                      Failure = ex
+                                      Dialog.DialogResult = DialogResult.Cancel
+                                  End Try
                               End Sub
         Poll.Start()
         button.PerformClick()
+        If Failure IsNot Nothing Then Throw Failure
+        Assert.Equal(answers.Length, Answered.Count)
     End Sub
 
     Sub Press(dialog As Form, text As String)

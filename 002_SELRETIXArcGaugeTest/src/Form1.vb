@@ -111,8 +111,13 @@ Public Class Form1
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The designer binds the gauge properties and the check states to My.Settings with
-        ' OnPropertyChanged, so the settings already hold the current values; Save only writes
-        ' them out.
+        ' OnPropertyChanged, but Mono's bindings do not push a changed property, so each binding
+        ' writes its control's value into the settings before Save writes them out.
+        For Each BoundControl As Control In Me.Controls
+            For Each SettingBinding As Binding In BoundControl.DataBindings
+                SettingBinding.WriteValue()
+            Next
+        Next
         My.Settings.Save()   'remember entered data
     End Sub
 
