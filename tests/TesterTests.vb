@@ -235,4 +235,19 @@ Public Class TesterTests
         Assert.Equal(400.0F, Gauge.Range)
         Assert.True(Control(Of CheckBox)("chkShowInner").Checked)
     End Sub
+
+    <Fact>
+    Public Sub StartKeepsValuesPastTheSliderEndsAndTheInnerReadout()
+        For Each Box In {"chkAutoOffset", "chkTickScale", "chkAutoRedZone", "chkShowInner"}
+            Control(Of CheckBox)(Box).Checked = True
+        Next
+        Slide(Control(Of TrackBar)("trackBarValue"), 1000)
+        Dim Saved = {Gauge.SweepOffset, Gauge.RangeOffset, Gauge.RedZone}
+        Window.Close()
+        Settings.Reload()
+        Start()
+        Assert.Equal(Saved, {Gauge.SweepOffset, Gauge.RangeOffset, Gauge.RedZone})
+        Assert.Equal({-200, 100, 500}, {"TrackBarSweepOffset", "TrackBarRangeOffset", "TrackBarRedZone"}.Select(Function(n) Control(Of TrackBar)(n).Value))
+        Assert.Same(Find(Of ArcGauge)(Window, "ArcGauge2"), Control(Of Label)("lblGauge2").Parent)
+    End Sub
 End Class

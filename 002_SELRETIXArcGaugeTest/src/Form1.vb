@@ -2,10 +2,10 @@ Imports SELRETIX.ArcGauge
 Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' Each Value assignment throws ArgumentOutOfRangeException if the saved gauge value lies
-        ' outside the Minimum..Maximum set in the designer, for example -100..101 for the pointer
-        ' spinners. These assignments also raise ValueChanged, which writes the same value back to
-        ' the gauge.
+        ' A spinner's Value assignment throws ArgumentOutOfRangeException if the saved gauge value
+        ' lies outside the Minimum..Maximum set in the designer, for example -100..101 for the
+        ' pointer spinners; only the spinners themselves set those values. These assignments also
+        ' raise ValueChanged, which writes the same value back to the gauge.
         nudPointerStart.Value = ArcGauge1.PointerStart
         nudPointerEnd.Value = ArcGauge1.PointerEnd
         nudPointerWidth.Value = ArcGauge1.PointerWidth
@@ -27,14 +27,15 @@ Public Class Form1
         nudTickScale.Value = Math.Log10(ArcGauge1.TickScale)
 
         ' Setting a TrackBar's Value raises ValueChanged but not Scroll, so this fills the
-        ' read-only text box without writing back to the gauge.
+        ' read-only text box without writing back to the gauge. Fixed Pointer, Dynamic Ranging and
+        ' Moving Red Zone can leave the gauge past a slider's end, so that slider stops at its end.
         TrackBarSweep.Value = ArcGauge1.Sweep
-        TrackBarSweepOffset.Value = ArcGauge1.SweepOffset
+        TrackBarSweepOffset.Value = Math.Min(Math.Max(ArcGauge1.SweepOffset, TrackBarSweepOffset.Minimum), TrackBarSweepOffset.Maximum)
 
         TrackBarRange.Value = ArcGauge1.Range
-        TrackBarRangeOffset.Value = ArcGauge1.RangeOffset
+        TrackBarRangeOffset.Value = Math.Min(Math.Max(ArcGauge1.RangeOffset, TrackBarRangeOffset.Minimum), TrackBarRangeOffset.Maximum)
 
-        TrackBarRedZone.Value = ArcGauge1.RedZone
+        TrackBarRedZone.Value = Math.Min(Math.Max(ArcGauge1.RedZone, TrackBarRedZone.Minimum), TrackBarRedZone.Maximum)
         chkRMarker.Checked = ArcGauge1.RedZoneMarker
         cmdRedzone.FlatAppearance.BorderColor = ArcGauge1.RedZoneColor
 
@@ -54,6 +55,8 @@ Public Class Form1
 
         nudClipBorder.Value = ArcGauge1.ClipBorder
 
+        ' The designer adds lblGauge2 to the form after the bound check box has moved it onto ArcGauge2.
+        chkShowInner_CheckedChanged(chkShowInner, EventArgs.Empty)
         ArcGauge1.Refresh()
         ArcGauge2.Refresh()
 
