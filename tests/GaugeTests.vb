@@ -173,6 +173,9 @@ Public Class PointerTests
         Assert.Equal(2.0F, Cap.WidthScale)
         g.PointerEndCap = LineCap.Flat
         Assert.Null(g.CustomPointer)
+        g.CustomPointer = Cap
+        g.CustomPointer = Nothing
+        Assert.Null(g.CustomPointer)
     End Sub
 End Class
 
@@ -246,6 +249,7 @@ Public Class PropertyRuleTests
     <InlineData("TickTextTop", 0, 80)>
     <InlineData("TickTextTop", 120, 100)>
     <InlineData("PointerStart", 0, 40)>
+    <InlineData("PointerWidth", -2, -2)>
     <InlineData("ClipBorder", -5, 0)>
     <InlineData("ClipBorder", 150, 100)>
     <InlineData("SizeMode", 9, 0)>

@@ -55,6 +55,8 @@ Public Class GridTests
         Assert.Equal(150.0F, Gauge.Value)
         Dim Centre As Integer = Math.Max(Gauge.Width, Gauge.Height) \ 2
         Assert.True(Shows(Render(Gauge), New Point(Centre, Centre - 12), Color.Red))
+        Edit("PointerStyle", "Bitmap")
+        Render(Gauge)
         Edit("PointerStyle", "Band")
         Assert.Equal(ArcGauge.PointerStyleType.Band, Gauge.PointerStyle)
         Edit("BackColor", "Navy")

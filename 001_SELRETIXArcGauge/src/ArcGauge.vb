@@ -70,6 +70,7 @@ Imports System.ComponentModel
         MyMatrix = New Drawing2D.Matrix()
         ' Each Refresh builds a new square bitmap, and OnPaint only copies it, so anything
         ' drawn here changes only on the next Refresh.
+        If buffer IsNot Nothing Then buffer.Dispose()
         buffer = New Bitmap(Shorter, Shorter, Imaging.PixelFormat.Format32bppArgb)
         MyGraphics = System.Drawing.Graphics.FromImage(buffer)
         MyGraphics.InterpolationMode = InterpolationMode.HighQualityBicubic
@@ -78,6 +79,7 @@ Imports System.ComponentModel
         ' Border width is a percentage of the radius, not pixels: BorderWidth 5 with Center
         ' 100 gives a 5 pixel pen. This pen replaces the one the BorderWidth setter adjusts,
         ' so the percentage rule applies on every Refresh.
+        BorderPen.Dispose()
         BorderPen = New Pen(myBorderColor, (Center * myBorderWidth) / 100)
         BorderPen.Alignment = PenAlignment.Inset
 
@@ -193,6 +195,7 @@ Imports System.ComponentModel
                     SliceArea.AddPolygon(New PointF() {New PointF(X1, Y1), New PointF(Center, Center), New PointF(Center, Center * (1 + myClipBorder / 100)), New PointF(X1, Y1)})
                     SliceArea.AddPolygon(New PointF() {New PointF(XEnd, YEnd), New PointF(Center, Center), New PointF(Center, Center * (1 + myClipBorder / 100)), New PointF(XEnd, YEnd)})
                     MyReg.Union(SliceArea)
+                    SliceArea.Dispose()
                     BorderPath.AddArc(0, 0, Shorter, Shorter, 270 - tDeg / 2, tDeg)
                     ' A full circle has no open side, so no closing lines are added.
                     If tDeg < 360 Then
@@ -407,7 +410,17 @@ Imports System.ComponentModel
 
                 End If
             Next
+            sf.Dispose()
         End If
+        MyGraphics.Dispose()
+        MyMatrix.Dispose()
+        ClipPath.Dispose()
+        BorderPath.Dispose()
+        MyGreyPen.Dispose()
+        MyTickPen.Dispose()
+        MyRedTickPen.Dispose()
+        MyBrush.Dispose()
+        MyRedZoneTextBrush.Dispose()
         ' The base Refresh at the top painted the previous bitmap; this invalidation shows the
         ' new one.
         Me.Invalidate()
@@ -850,7 +863,7 @@ Imports System.ComponentModel
             Return myPointerWidth * myPointerWidthSign
         End Get
         Set(ByVal Value As Integer)
-            If myPointerWidth <> Math.Abs(Value) Then
+            If myPointerWidth <> Math.Abs(Value) OrElse myPointerWidthSign <> Math.Sign(Value) Then
                 ' The sign picks the shading blend (positive is sigma bell, negative is
                 ' triangular), and the magnitude is the width in pixels.
                 myPointerWidthSign = Math.Sign(Value)
@@ -974,9 +987,9 @@ Imports System.ComponentModel
         Set(ByVal Value As System.Drawing.Drawing2D.CustomLineCap)
             If myCustomPointer Is Nothing OrElse Not myCustomPointer.Equals(Value) Then
                 ' A clone is stored so the size scaling in Refresh changes this copy and not
-                ' the caller's cap.
-                myCustomPointer = CType(Value.Clone(), CustomLineCap)
-                PointerPen.CustomEndCap = myCustomPointer
+                ' the caller's cap. Nothing clears it.
+                myCustomPointer = If(Value Is Nothing, Nothing, CType(Value.Clone(), CustomLineCap))
+                If myCustomPointer IsNot Nothing Then PointerPen.CustomEndCap = myCustomPointer
                 NotifyPropertyChanged("CustomPointer")
                 Me.Invalidate()
             End If
@@ -1185,6 +1198,9 @@ Imports System.ComponentModel
                 MyGraphics.FillRegion(ArcBrush, ArcMask)
 
             End If
+            HMBound.Dispose()
+            Path.Dispose()
+            ArcMask.Dispose()
 
         ElseIf myPointerStyle = PointerStyleType.ShadedLinear Then
             Dim PointerValue As Single = (Me.Value - myRangeOffset) / myRangePerSweep
@@ -1269,7 +1285,11 @@ Imports System.ComponentModel
                 End If
 
                 MyGraphics.FillRegion(ShadeBrush, ArcMask)
+                ShadeBrush.Dispose()
             End If
+            HMBound.Dispose()
+            Path.Dispose()
+            ArcMask.Dispose()
         ElseIf myPointerStyle = PointerStyleType.ShadedRadial Then
             Dim PointerValue As Single = (Me.Value - myRangeOffset) / myRangePerSweep
             While PointerValue > mySweep
@@ -1336,7 +1356,11 @@ Imports System.ComponentModel
                 Dim pn As New Pen(ShadeBrush, (X - Y) * 2)
                 pn.Alignment = PenAlignment.Center
                 MyGraphics.DrawArc(pn, Y, Y, OMDiameter, OMDiameter, PointerSweepStart, PointerValue)
+                pn.Dispose()
+                ShadeBrush.Dispose()
             End If
+            HMBound.Dispose()
+            Path.Dispose()
 
         ElseIf myPointerStyle = PointerStyleType.Bitmap Then
             MyGraphics.SmoothingMode = SmoothingMode.None
@@ -1357,9 +1381,9 @@ Imports System.ComponentModel
             MyMatrix.RotateAt(PointerValue, New PointF(Center, Center))
             MyGraphics.Transform = MyMatrix
             ' The bitmap is stretched to PointerWidth pixels across, between the start and end
-            ' radii.
+            ' radii. Without a bitmap no pointer is drawn.
             Dim MyRect As New RectangleF(Center - myPointerWidth / 2, X, myPointerWidth, Y - X)
-            MyGraphics.DrawImage(myPointerBitmap, MyRect)
+            If myPointerBitmap IsNot Nothing Then MyGraphics.DrawImage(myPointerBitmap, MyRect)
 
 
         End If
@@ -1390,6 +1414,10 @@ Imports System.ComponentModel
         End If
 
         MyGraphics.TranslateTransform(myGaugeOffset.Width, myGaugeOffset.Height)
+        MyGreyPen.Dispose()
+        MyTickPen.Dispose()
+        MyBrush.Dispose()
+        MyMatrix.Dispose()
     End Sub
 
     ' Occur when the control is resized.
