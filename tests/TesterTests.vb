@@ -228,12 +228,16 @@ Public Class TesterTests
         Control(Of NumericUpDown)("nudTickWidth").Value = 5
         Slide(Control(Of TrackBar)("TrackBarRange"), 400)
         Control(Of CheckBox)("chkShowInner").Checked = True
+        Control(Of ListBox)("lstSizeMode").SelectedItem = "Height"
+        Control(Of ListBox)("lstClipMode").SelectedItem = "Sector"
         Window.Close()
         Settings.Reload()
         Start()
         Assert.Equal(5, Gauge.TickWidth)
         Assert.Equal(400.0F, Gauge.Range)
         Assert.True(Control(Of CheckBox)("chkShowInner").Checked)
+        Assert.Equal(ArcGauge.GaugeSizeMode.Height, Gauge.SizeMode)
+        Assert.Equal("Sector", Control(Of ListBox)("lstClipMode").SelectedItem)
     End Sub
 
     <Fact>

@@ -902,12 +902,13 @@ Partial Class Form1
         Me.ArcGauge1.BorderWidth = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.BRDRWIDE
         Me.ArcGauge1.CenterSize = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.CNTRSIZE
         Me.ArcGauge1.ClipBorder = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.CLIPBRDR
-        Me.ArcGauge1.ClipMode = SELRETIX.ArcGauge.ArcGauge.GaugeClipMode.Circle
+        Me.ArcGauge1.ClipMode = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.CLIPMODE
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BackColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BACKCOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BorderColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BRDRCOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("BorderWidth", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "BRDRWIDE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("CenterSize", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "CNTRSIZE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("ClipBorder", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "CLIPBRDR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("ClipMode", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "CLIPMODE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("Font", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "TEXTFONT", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("ForeColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "FORECOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("GaugeOffset", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "GAUGEOFF", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
@@ -921,6 +922,7 @@ Partial Class Form1
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("RedZone", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "REDZONE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("RedZoneColor", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "REDZCOLR", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("RedZoneMarker", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "REDZONEM", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("SizeMode", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "SIZEMODE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("SubTicks", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "SUBTICKS", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("SubTickSize", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "SUBTSIZE", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.ArcGauge1.DataBindings.Add(New System.Windows.Forms.Binding("Sweep", Global.SELRETIX.ArcGaugeTest.My.MySettings.Default, "SWEEP", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
@@ -953,7 +955,7 @@ Partial Class Form1
         Me.ArcGauge1.RedZoneColor = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.REDZCOLR
         Me.ArcGauge1.RedZoneMarker = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.REDZONEM
         Me.ArcGauge1.Size = New System.Drawing.Size(350, 350)
-        Me.ArcGauge1.SizeMode = SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode.Larger
+        Me.ArcGauge1.SizeMode = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SIZEMODE
         Me.ArcGauge1.SubTicks = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SUBTICKS
         Me.ArcGauge1.SubTickSize = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SUBTSIZE
         Me.ArcGauge1.Sweep = Global.SELRETIX.ArcGaugeTest.My.MySettings.Default.SWEEP

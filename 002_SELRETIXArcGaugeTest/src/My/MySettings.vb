@@ -436,12 +436,13 @@ Partial Friend NotInheritable Class MySettings
     End Property
 
     <Global.System.Configuration.UserScopedSetting(), _
+    Global.System.Configuration.DefaultSettingValueAttribute("Larger"), _
     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
-    Public Property SIZEMODE() As SELRETIX.ArcGauge.ArcGauge
+    Public Property SIZEMODE() As SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode
         Get
-            Return CType(Me("SIZEMODE"), SELRETIX.ArcGauge.ArcGauge)
+            Return CType(Me("SIZEMODE"), SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode)
         End Get
-        Set(ByVal value As SELRETIX.ArcGauge.ArcGauge)
+        Set(ByVal value As SELRETIX.ArcGauge.ArcGauge.GaugeSizeMode)
             Me("SIZEMODE") = value
         End Set
     End Property
