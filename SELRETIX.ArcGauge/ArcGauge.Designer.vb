@@ -17,7 +17,7 @@ Partial Class ArcGauge
         myTickMarks = 26
         myTickScale = 1
         myTickTextFont = New Font("Microsoft Sans Serif", 8.25!)
-        myTicStart = 1
+        myTickStart = 1
         myTickEnd = 0.8
         myTickWidth = 2
         myTickTextTop = 0.8
@@ -27,7 +27,7 @@ Partial Class ArcGauge
         myPointerWidth = 2
         myPointerWidthSign = 1
         myPointerColor = Color.Orange
-        myTickKColor = Color.Yellow
+        myTickColor = Color.Yellow
         myBorderColor = Color.LightGray
         myBorderWidth = 5
         myRedZoneColor = Color.Red

@@ -25,36 +25,36 @@ Imports System.ComponentModel
         Dim MyBrush, MyRedZoneTextBrush As SolidBrush
 
         MyGreyPen = New Pen(Me.ForeColor)
-        MyTickPen = New Pen(myTickKColor, myTickWidth)
+        MyTickPen = New Pen(myTickColor, myTickWidth)
         MyBrush = New SolidBrush(Me.ForeColor)
         MyRedZoneTextBrush = New SolidBrush(myRedZoneColor)
         MyRedTickPen = New Pen(myRedZoneColor, myTickWidth)
 
         'Determine the size of the drawing
-        If ClientRectangle.Width > ClientRectangle.Height Then Shorter = ClientRectangle.Width Else Shorter = ClientRectangle.Height
+        If ClientRectangle.Width > ClientRectangle.Height Then GaugeSize = ClientRectangle.Width Else GaugeSize = ClientRectangle.Height
         ' The line above picks the larger side, which serves as the Larger mode; the other
         ' modes overwrite it.
         If mySizeMode = GaugeSizeMode.Smaller Then
-            If ClientRectangle.Width < ClientRectangle.Height Then Shorter = ClientRectangle.Width Else Shorter = ClientRectangle.Height
+            If ClientRectangle.Width < ClientRectangle.Height Then GaugeSize = ClientRectangle.Width Else GaugeSize = ClientRectangle.Height
         End If
         If mySizeMode = GaugeSizeMode.Height Then
-            Shorter = ClientRectangle.Height
+            GaugeSize = ClientRectangle.Height
         End If
         If mySizeMode = GaugeSizeMode.Width Then
-            Shorter = ClientRectangle.Width
+            GaugeSize = ClientRectangle.Width
         End If
         ' A floor of 20 pixels keeps the bitmap and the derived radius usable on very small
         ' controls.
-        If Shorter < 20 Then Shorter = 20
+        If GaugeSize < 20 Then GaugeSize = 20
 
-        ' OrgShorter holds the size seen on the previous Refresh; the first call only records
+        ' PreviousGaugeSize holds the size seen on the previous Refresh; the first call only records
         ' it.
-        If OrgShorter = 0 Then OrgShorter = Shorter
-        If OrgShorter <> Shorter Then 'Force a recalc of all positioning values
+        If PreviousGaugeSize = 0 Then PreviousGaugeSize = GaugeSize
+        If PreviousGaugeSize <> GaugeSize Then 'Force a recalc of all positioning values
             ' Custom pointer caps are scaled by the size ratio so they keep their proportion:
             ' growing from 200 to 300 pixels multiplies WidthScale by 1.5. Caps with
             ' WidthScale 0 are left alone.
-            Dim MyScale As Single = Shorter / OrgShorter
+            Dim MyScale As Single = GaugeSize / PreviousGaugeSize
             If myPointerEndCap = System.Drawing.Drawing2D.LineCap.Custom AndAlso myCustomPointer IsNot Nothing Then
                 If Not myCustomPointer.WidthScale = 0 Then
                     myCustomPointer.WidthScale *= MyScale
@@ -62,16 +62,16 @@ Imports System.ComponentModel
                     PointerPen.CustomEndCap = myCustomPointer
                 End If
             End If
-            OrgShorter = Shorter
+            PreviousGaugeSize = GaugeSize
         End If
 
         ' Integer division: a 201 pixel bitmap has Center 100.
-        Center = Shorter \ 2
+        Center = GaugeSize \ 2
         MyMatrix = New Drawing2D.Matrix()
         ' Each Refresh builds a new square bitmap, and OnPaint only copies it, so anything
         ' drawn here changes only on the next Refresh.
         If buffer IsNot Nothing Then buffer.Dispose()
-        buffer = New Bitmap(Shorter, Shorter, Imaging.PixelFormat.Format32bppArgb)
+        buffer = New Bitmap(GaugeSize, GaugeSize, Imaging.PixelFormat.Format32bppArgb)
         MyGraphics = System.Drawing.Graphics.FromImage(buffer)
         MyGraphics.InterpolationMode = InterpolationMode.HighQualityBicubic
         MyGraphics.PixelOffsetMode = PixelOffsetMode.Half
@@ -89,19 +89,19 @@ Imports System.ComponentModel
 
         Select Case myClipMode
             Case GaugeClipMode.Circle
-                ClipPath.AddEllipse(0, 0, Shorter, Shorter)
+                ClipPath.AddEllipse(0, 0, GaugeSize, GaugeSize)
                 MyReg = New Region(ClipPath)
                 ' The border ellipse is one pixel larger all round than the clip, and the
                 ' inset pen keeps the stroke inside it, so the stroke lands on the clipped
                 ' edge.
-                BorderPath.AddEllipse(-1, -1, Shorter + 2, Shorter + 2)
+                BorderPath.AddEllipse(-1, -1, GaugeSize + 2, GaugeSize + 2)
                 If myBorderWidth <> 0 Then MyGraphics.DrawPath(BorderPen, BorderPath)
 
             ' The clip is rectangular, but the border is still drawn as a circle.
             Case GaugeClipMode.None
-                ClipPath.AddRectangle(New Rectangle(0, 0, Shorter, Shorter))
+                ClipPath.AddRectangle(New Rectangle(0, 0, GaugeSize, GaugeSize))
                 MyReg = New Region(ClipPath)
-                BorderPath.AddEllipse(-1, -1, Shorter + 2, Shorter + 2)
+                BorderPath.AddEllipse(-1, -1, GaugeSize + 2, GaugeSize + 2)
                 If myBorderWidth <> 0 Then MyGraphics.DrawPath(BorderPen, BorderPath)
 
             Case GaugeClipMode.Rectangle
@@ -115,7 +115,7 @@ Imports System.ComponentModel
                 ' The pie is centred on 270 (straight up) and is ClipBorder degrees wider than
                 ' the sweep, half on each side. Example: Sweep 260 and ClipBorder 10 give tDeg
                 ' 270 and a start angle of 135.
-                ClipPath.AddPie(New Rectangle(0, 0, Shorter, Shorter), 270 - tDeg / 2, tDeg)
+                ClipPath.AddPie(New Rectangle(0, 0, GaugeSize, GaugeSize), 270 - tDeg / 2, tDeg)
                 MyReg = New Region(ClipPath)
                 ' Point 0 of a pie path is the centre, so point 1 is where the arc starts and
                 ' the last point that is not the centre again (as Mono adds) is where it ends.
@@ -127,7 +127,7 @@ Imports System.ComponentModel
                 YEnd = ClipPath.PathPoints(ArcEnd).Y
                 ' Beyond a full circle the arc end points no longer mark the lowest edge, so
                 ' this forces the last branch below.
-                If tDeg > 360 Then Y1 = Shorter
+                If tDeg > 360 Then Y1 = GaugeSize
                 ' The flat bottom edge sits ClipBorder percent of the radius below the centre:
                 ' Center 100 and ClipBorder 10 give 110.
                 YStart = (Center) * (1 + myClipBorder / 100)
@@ -135,7 +135,7 @@ Imports System.ComponentModel
                 ' YStart and a bottom edge, and add that rectangle to the clip.
                 If Y1 < Center Then
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(Shorter, Single), CType(Shorter, Single), CType(270 - tDeg / 2, Single), CType(tDeg, Single))
+                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), CType(270 - tDeg / 2, Single), CType(tDeg, Single))
                     BorderPath.Flatten()
                     BorderPath.AddLine(XEnd, YEnd, XEnd, YStart)
                     BorderPath.AddLine(XEnd, YStart, X1, YStart)
@@ -143,15 +143,15 @@ Imports System.ComponentModel
                     MyReg.Union(New RectangleF(X1, Y1, XEnd - X1, YStart - Y1))
                 ElseIf Y1 >= Center And Y1 <= YStart Then
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(Shorter, Single), CType(Shorter, Single), CType(180, Single), CType(180, Single))
+                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), CType(180, Single), CType(180, Single))
                     BorderPath.Flatten()
-                    BorderPath.AddLine(CType(Shorter, Single), CType(Center, Single), CType(Shorter, Single), YStart)
-                    BorderPath.AddLine(CType(Shorter, Single), YStart, CType(0, Single), YStart)
+                    BorderPath.AddLine(CType(GaugeSize, Single), CType(Center, Single), CType(GaugeSize, Single), YStart)
+                    BorderPath.AddLine(CType(GaugeSize, Single), YStart, CType(0, Single), YStart)
                     BorderPath.CloseFigure()
-                    MyReg.Union(New RectangleF(0, Center, Shorter, YStart - Center))
+                    MyReg.Union(New RectangleF(0, Center, GaugeSize, YStart - Center))
                 Else
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(Shorter, Single), CType(Shorter, Single), 270 - tDeg / 2, CType(tDeg, Single))
+                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), 270 - tDeg / 2, CType(tDeg, Single))
                     BorderPath.Flatten()
                     BorderPath.CloseFigure()
                     MyReg.Union(New RectangleF(X1, Center, XEnd - X1, YEnd - Center))
@@ -178,7 +178,7 @@ Imports System.ComponentModel
                 ' In this mode the pie is widened by only a fraction of ClipBorder, not the
                 ' full value used in Rectangle mode.
                 Dim tDeg = mySweep + myClipBorder * 0.827F
-                ClipPath.AddPie(New Rectangle(0, 0, Shorter, Shorter), 270 - tDeg / 2, tDeg)
+                ClipPath.AddPie(New Rectangle(0, 0, GaugeSize, GaugeSize), 270 - tDeg / 2, tDeg)
                 ClipPath.CloseFigure()
                 MyReg = New Region(ClipPath)
                 Dim ArcEnd As Integer = ClipPath.PointCount - 1
@@ -196,14 +196,14 @@ Imports System.ComponentModel
                     SliceArea.AddPolygon(New PointF() {New PointF(XEnd, YEnd), New PointF(Center, Center), New PointF(Center, Center * (1 + myClipBorder / 100)), New PointF(XEnd, YEnd)})
                     MyReg.Union(SliceArea)
                     SliceArea.Dispose()
-                    BorderPath.AddArc(0, 0, Shorter, Shorter, 270 - tDeg / 2, tDeg)
+                    BorderPath.AddArc(0, 0, GaugeSize, GaugeSize, 270 - tDeg / 2, tDeg)
                     ' A full circle has no open side, so no closing lines are added.
                     If tDeg < 360 Then
                         BorderPath.AddLine(XEnd, YEnd, Center, CSng(Center * (1 + myClipBorder / 100)))
                         BorderPath.AddLine(Center, CSng(Center * (1 + myClipBorder / 100)), X1, Y1)
                     End If
                 Else
-                    MyReg.Union(New RectangleF(X1, Center, Shorter - X1 * 2, Y1 - Center))
+                    MyReg.Union(New RectangleF(X1, Center, GaugeSize - X1 * 2, Y1 - Center))
                 End If
                 MyMatrix.Reset()
                 MyMatrix.RotateAt(SweepOffset, New PointF(Center, Center))
@@ -226,7 +226,7 @@ Imports System.ComponentModel
         If myCenterSize > 0 Then
             ' CenterSize is a fraction of the full size: 0.4 on a 200 pixel gauge gives an 80
             ' pixel hub at 60,60.
-            Dim MyNewSize As Single = Shorter * myCenterSize
+            Dim MyNewSize As Single = GaugeSize * myCenterSize
             Dim MyNewPos As Single = Center - Center * myCenterSize
             MyHub = New RectangleF(MyNewPos, MyNewPos, MyNewSize, MyNewSize)
 
@@ -249,21 +249,21 @@ Imports System.ComponentModel
         End If
 
         'Draw the tick marks
-        If myTicStart <= 1 Then
+        If myTickStart <= 1 Then
             Dim StartTick As Single
             ' Ticks are drawn as a vertical line above the centre and then rotated into place,
             ' so 0 here means straight up. The first tick sits half the sweep before
             ' SweepOffset: with Sweep 260 and offset 0 that is -130 degrees.
             StartTick = mySweepOffset - mySweep / 2
-            Dim TicStart, TickEnd As Single
-            Dim SlopeEnd As Single
+            Dim TickStart, TickEnd As Single
+            Dim RedZoneAngle As Single
             ' Angle from the start of the scale at which the red zone begins. Example: Range
             ' 100, Sweep 260, RangeOffset 0 and RedZone 80 give 80 / (100 / 260) = 208
             ' degrees.
-            SlopeEnd = (myRedZone - myRangeOffset) / myRangePerSweep
+            RedZoneAngle = (myRedZone - myRangeOffset) / myRangePerSweep
             ' Fractions of the radius become y positions above the centre: Center 100,
             ' TickStart 1 and TickEnd 0.8 give a tick from y 0 to y 20.
-            TicStart = Center - Center * myTicStart
+            TickStart = Center - Center * myTickStart
             TickEnd = Center - Center * myTickEnd
 
             If mySweep > 0 Then
@@ -276,19 +276,19 @@ Imports System.ComponentModel
                         MyGraphics.Transform = MyMatrix
                         If myRangeSign > 0 Then
                             ' The -0.0001 margin absorbs rounding, so a tick that lands on
-                            ' SlopeEnd counts as red. RedZone 0 means there is no red zone.
-                            If MyTick - SlopeEnd < -0.0001 OrElse myRedZone = 0 Then
-                                MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, TickEnd)
+                            ' RedZoneAngle counts as red. RedZone 0 means there is no red zone.
+                            If MyTick - RedZoneAngle < -0.0001 OrElse myRedZone = 0 Then
+                                MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, TickEnd)
                             Else
-                                MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, TickEnd)
+                                MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, TickEnd)
                             End If
                         Else
                             ' With a negative Range the scale runs backwards, so the red zone
                             ' is counted from the far end of the sweep.
-                            If MyTick - (mySweep - SlopeEnd) < -0.0001 OrElse myRedZone = 0 Then
-                                MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, TickEnd)
+                            If MyTick - (mySweep - RedZoneAngle) < -0.0001 OrElse myRedZone = 0 Then
+                                MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, TickEnd)
                             Else
-                                MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, TickEnd)
+                                MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, TickEnd)
                             End If
                         End If
 
@@ -303,10 +303,10 @@ Imports System.ComponentModel
                         ' tick length and the others 50%. With SubTickSize set, all sub-ticks
                         ' share that one length.
                         If mySubTickSize = 0 Then
-                            TickD = CInt(TicStart + 0.7 * (TickEnd - TicStart))
-                            TickD2 = CInt(TicStart + 0.5 * (TickEnd - TicStart))
+                            TickD = CInt(TickStart + 0.7 * (TickEnd - TickStart))
+                            TickD2 = CInt(TickStart + 0.5 * (TickEnd - TickStart))
                         Else
-                            TickD = CInt(TicStart + mySubTickSize * (TickEnd - TicStart))
+                            TickD = CInt(TickStart + mySubTickSize * (TickEnd - TickStart))
                             TickD2 = TickD
                         End If
 
@@ -325,16 +325,16 @@ Imports System.ComponentModel
                                     MyMatrix.RotateAt(StartTick + MyTick + SubTick, New PointF(Center, Center))
                                     MyGraphics.Transform = MyMatrix
                                     If myRangeSign > 0 Then
-                                        If MyTick + SubTick - SlopeEnd < -0.0001 OrElse myRedZone = 0 Then
-                                            MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
+                                        If MyTick + SubTick - RedZoneAngle < -0.0001 OrElse myRedZone = 0 Then
+                                            MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
                                         Else
-                                            MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
+                                            MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
                                         End If
                                     Else
-                                        If MyTick + SubTick - (mySweep - SlopeEnd) < -0.0001 OrElse myRedZone = 0 Then
-                                            MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
+                                        If MyTick + SubTick - (mySweep - RedZoneAngle) < -0.0001 OrElse myRedZone = 0 Then
+                                            MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
                                         Else
-                                            MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
+                                            MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, If(myTickMarks = SubTick * 2, TickD, TickD2))
                                         End If
                                     End If
                                 End If
@@ -346,16 +346,16 @@ Imports System.ComponentModel
                         MyMatrix.RotateAt(MyTick + StartTick, New PointF(Center, Center))
                         MyGraphics.Transform = MyMatrix
                         If myRangeSign > 0 Then
-                            If MyTick < SlopeEnd OrElse myRedZone = 0 Then
-                                MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, TickEnd)
+                            If MyTick < RedZoneAngle OrElse myRedZone = 0 Then
+                                MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, TickEnd)
                             Else
-                                MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, TickEnd)
+                                MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, TickEnd)
                             End If
                         Else
-                            If MyTick < mySweep - SlopeEnd OrElse myRedZone = 0 Then
-                                MyGraphics.DrawLine(MyTickPen, Center, TicStart, Center, TickEnd)
+                            If MyTick < mySweep - RedZoneAngle OrElse myRedZone = 0 Then
+                                MyGraphics.DrawLine(MyTickPen, Center, TickStart, Center, TickEnd)
                             Else
-                                MyGraphics.DrawLine(MyRedTickPen, Center, TicStart, Center, TickEnd)
+                                MyGraphics.DrawLine(MyRedTickPen, Center, TickStart, Center, TickEnd)
                             End If
                         End If
                     End If
@@ -477,7 +477,7 @@ Imports System.ComponentModel
     Dim mySubTicks As Integer
     Dim mySubTickSize As Single
     Dim myTickTextFont As Font
-    Dim myTicStart, myTickEnd As Single 'Stored as a percentage
+    Dim myTickStart, myTickEnd As Single 'Stored as a percentage
     Dim myTickWidth As Integer
     Dim myTickTextTop As Single
     Dim myTextValue As Boolean
@@ -497,7 +497,7 @@ Imports System.ComponentModel
 #End Region
 
 #Region "Colors"
-    Dim myPointerColor, myTickKColor, myBorderColor As System.Drawing.Color
+    Dim myPointerColor, myTickColor, myBorderColor As System.Drawing.Color
     Dim myBorderWidth As Integer
     Dim myRedZoneColor As System.Drawing.Color
     Dim myRedZoneMarker, RedZoneActive As Boolean
@@ -505,10 +505,10 @@ Imports System.ComponentModel
 
 #Region "Private stuff"
 
-    Dim OrgShorter As Single
+    Dim PreviousGaugeSize As Single
     Dim myDecimalPlaces As Integer
     Dim buffer As Bitmap
-    Dim Shorter As Integer
+    Dim GaugeSize As Integer
     Dim Center As Integer
     Dim TextHeight As Single
     Dim PointerPen, BorderPen As Pen
@@ -751,16 +751,16 @@ Imports System.ComponentModel
     End Property
     <Category("Appearance"), Description("Start point of the tick marks"), Browsable(True), DefaultValue(100)> Property TickStart() As Integer
         Get
-            Return CInt(myTicStart * 100)
+            Return CInt(myTickStart * 100)
         End Get
         Set(ByVal Value As Integer)
-            If myTicStart <> CSng(Math.Round(Value / 100, 2)) Then
+            If myTickStart <> CSng(Math.Round(Value / 100, 2)) Then
                 ' Fraction of the radius measured from the centre; 100 or more pins the tick
                 ' start to the outer edge.
                 If Value >= 100 Then
-                    myTicStart = 1
+                    myTickStart = 1
                 Else
-                    myTicStart = CSng(Math.Round(Value / 100, 2))
+                    myTickStart = CSng(Math.Round(Value / 100, 2))
                 End If
                 NotifyPropertyChanged("TickStart")
                 Me.Refresh()
@@ -1014,11 +1014,11 @@ Imports System.ComponentModel
 
     <Description("Color of the ticks."), Browsable(True), DefaultValue(GetType(Color), "Yellow"), Category("Appearance")> Public Property TickColor() As Color
         Get
-            Return myTickKColor
+            Return myTickColor
         End Get
         Set(ByVal Value As Color)
-            If myTickKColor <> Value Then
-                myTickKColor = Value
+            If myTickColor <> Value Then
+                myTickColor = Value
                 NotifyPropertyChanged("TickColor")
                 Me.Refresh()
             End If
@@ -1096,7 +1096,7 @@ Imports System.ComponentModel
         Dim MyBrush As SolidBrush
 
         MyGreyPen = New Pen(Me.ForeColor)
-        MyTickPen = New Pen(myTickKColor, myTickWidth)
+        MyTickPen = New Pen(myTickColor, myTickWidth)
         MyBrush = New SolidBrush(Me.ForeColor)
         MyMatrix = New Drawing2D.Matrix()
         MyGraphics.InterpolationMode = InterpolationMode.HighQualityBicubic
@@ -1112,7 +1112,7 @@ Imports System.ComponentModel
 
         'Draw the text at the center
         If RedZoneActive And myRedZoneMarker Then
-            Dim MyNewSize As Single = Shorter * myCenterSize
+            Dim MyNewSize As Single = GaugeSize * myCenterSize
             Dim MyNewPos As Single = Center - Center * myCenterSize
 
             MyGraphics.FillEllipse(HubBrush, New RectangleF(MyNewPos, MyNewPos, MyNewSize, MyNewSize))
@@ -1163,20 +1163,20 @@ Imports System.ComponentModel
             ' A flag starts at the hub instead of at PointerStart; its needle is added further
             ' down.
             If myPointerStyle = PointerStyleType.Flag Then MyOtherStart = myCenterSize
-            Dim OMDiameter As Single = Shorter * Math.Abs(myPointerEnd)
-            Dim IMDiameter As Single = Shorter * Math.Abs(MyOtherStart)
+            Dim OMDiameter As Single = GaugeSize * Math.Abs(myPointerEnd)
+            Dim IMDiameter As Single = GaugeSize * Math.Abs(MyOtherStart)
             X = Center - Center * Math.Abs(MyOtherStart)
             Y = Center - Center * Math.Abs(myPointerEnd)
 
             ' The swap keeps the outer circle the larger one. X and Y are the top-left corners
             ' of the inner and outer circles.
             If OMDiameter < IMDiameter Then
-                OMDiameter = Shorter * Math.Abs(MyOtherStart)
-                IMDiameter = Shorter * Math.Abs(myPointerEnd)
+                OMDiameter = GaugeSize * Math.Abs(MyOtherStart)
+                IMDiameter = GaugeSize * Math.Abs(myPointerEnd)
                 X = Center - Center * Math.Abs(myPointerEnd)
                 Y = Center - Center * Math.Abs(MyOtherStart)
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, Shorter, Shorter))
+            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim ArcMask As New Region
@@ -1209,20 +1209,20 @@ Imports System.ComponentModel
             End While
             If myRangeSign < 0 Then PointerValue = mySweep - PointerValue
             Dim PointerSweepStart As Single = 90 + mySweepOffset + (360 - mySweep) / 2
-            Dim OMDiameter As Single = Shorter * Math.Abs(myPointerEnd)
-            Dim IMDiameter As Single = Shorter * Math.Abs(myPointerStart)
+            Dim OMDiameter As Single = GaugeSize * Math.Abs(myPointerEnd)
+            Dim IMDiameter As Single = GaugeSize * Math.Abs(myPointerStart)
             Dim StartIsInner As Boolean = True
             X = Center - Center * Math.Abs(myPointerStart)
             Y = Center - Center * Math.Abs(myPointerEnd)
 
             If OMDiameter < IMDiameter Then
-                OMDiameter = Shorter * Math.Abs(myPointerStart)
-                IMDiameter = Shorter * Math.Abs(myPointerEnd)
+                OMDiameter = GaugeSize * Math.Abs(myPointerStart)
+                IMDiameter = GaugeSize * Math.Abs(myPointerEnd)
                 X = Center - Center * Math.Abs(myPointerEnd)
                 Y = Center - Center * Math.Abs(myPointerStart)
                 StartIsInner = False
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, Shorter, Shorter))
+            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim ArcMask As New Region
@@ -1297,20 +1297,20 @@ Imports System.ComponentModel
             End While
             If myRangeSign < 0 Then PointerValue = mySweep - PointerValue
             Dim PointerSweepStart As Single = 90 + mySweepOffset + (360 - mySweep) / 2
-            Dim OMDiameter As Single = Shorter * Math.Abs(myPointerEnd)
-            Dim IMDiameter As Single = Shorter * Math.Abs(myPointerStart)
+            Dim OMDiameter As Single = GaugeSize * Math.Abs(myPointerEnd)
+            Dim IMDiameter As Single = GaugeSize * Math.Abs(myPointerStart)
             Dim StartIsInner As Boolean = True
             X = Center - Center * Math.Abs(myPointerStart)
             Y = Center - Center * Math.Abs(myPointerEnd)
 
             If OMDiameter < IMDiameter Then
                 StartIsInner = False
-                OMDiameter = Shorter * Math.Abs(myPointerStart)
-                IMDiameter = Shorter * Math.Abs(myPointerEnd)
+                OMDiameter = GaugeSize * Math.Abs(myPointerStart)
+                IMDiameter = GaugeSize * Math.Abs(myPointerEnd)
                 X = Center - Center * Math.Abs(myPointerEnd)
                 Y = Center - Center * Math.Abs(myPointerStart)
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, Shorter, Shorter))
+            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim MyColor As Color
@@ -1327,10 +1327,10 @@ Imports System.ComponentModel
                     SurColor(0) = MyColor
                     ShadeBrush.CenterPoint = Path.PathPoints(0)
                     ShadeBrush.CenterColor = Me.PointerColor
-                    Dim Value As Single = (myPointerEnd - myPointerStart) / 2 + myPointerStart
+                    Dim FocusScale As Single = (myPointerEnd - myPointerStart) / 2 + myPointerStart
                     ' The focus scale sits halfway between the start and end fractions: 0.4
                     ' and 0.7 give 0.55.
-                    ShadeBrush.FocusScales = New PointF(Value, Value)
+                    ShadeBrush.FocusScales = New PointF(FocusScale, FocusScale)
 
                 Else
                     MyColor = myPointerColor
@@ -1338,8 +1338,8 @@ Imports System.ComponentModel
                     SurColor(0) = MyColor
                     ShadeBrush.CenterPoint = Path.PathPoints(0)
                     ShadeBrush.CenterColor = Color.FromArgb(myPointerColor.A, (myPointerColor.R + 128) Mod 256, (myPointerColor.G + 128) Mod 256, (Me.PointerColor.B + 128) Mod 256)
-                    Dim Value As Single = (myPointerStart - myPointerEnd) / 2 + myPointerEnd
-                    ShadeBrush.FocusScales = New PointF(Value, Value)
+                    Dim FocusScale As Single = (myPointerStart - myPointerEnd) / 2 + myPointerEnd
+                    ShadeBrush.FocusScales = New PointF(FocusScale, FocusScale)
                 End If
 
                 ShadeBrush.SurroundColors = SurColor
@@ -1423,7 +1423,7 @@ Imports System.ComponentModel
     ' Occur when the control is resized.
     Protected Overloads Overrides Sub OnResize(ByVal e As System.EventArgs)
         MyBase.OnResize(e)
-        ' The size drives Shorter and Center, so the bitmap is rebuilt.
+        ' The size drives GaugeSize and Center, so the bitmap is rebuilt.
         Me.Refresh()
     End Sub
     Protected Overloads Overrides Sub OnForeColorChanged(ByVal e As System.EventArgs)
