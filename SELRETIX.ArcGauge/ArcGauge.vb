@@ -21,10 +21,9 @@ Imports System.ComponentModel
         Dim ClipPath, BorderPath As System.Drawing.Drawing2D.GraphicsPath
         Dim MyMatrix As Drawing2D.Matrix
         Dim MyReg As Region
-        Dim MyRedTickPen, MyTickPen, MyGreyPen As Pen
+        Dim MyRedTickPen, MyTickPen As Pen
         Dim MyBrush, MyRedZoneTextBrush As SolidBrush
 
-        MyGreyPen = New Pen(Me.ForeColor)
         MyTickPen = New Pen(myTickColor, myTickWidth)
         MyBrush = New SolidBrush(Me.ForeColor)
         MyRedZoneTextBrush = New SolidBrush(myRedZoneColor)
@@ -135,7 +134,7 @@ Imports System.ComponentModel
                 ' YStart and a bottom edge, and add that rectangle to the clip.
                 If Y1 < Center Then
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), CType(270 - tDeg / 2, Single), CType(tDeg, Single))
+                    BorderPath.AddArc(0, 0, GaugeSize, GaugeSize, 270 - tDeg / 2, tDeg)
                     BorderPath.Flatten()
                     BorderPath.AddLine(XEnd, YEnd, XEnd, YStart)
                     BorderPath.AddLine(XEnd, YStart, X1, YStart)
@@ -143,15 +142,15 @@ Imports System.ComponentModel
                     MyReg.Union(New RectangleF(X1, Y1, XEnd - X1, YStart - Y1))
                 ElseIf Y1 >= Center And Y1 <= YStart Then
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), CType(180, Single), CType(180, Single))
+                    BorderPath.AddArc(0, 0, GaugeSize, GaugeSize, 180, 180)
                     BorderPath.Flatten()
-                    BorderPath.AddLine(CType(GaugeSize, Single), CType(Center, Single), CType(GaugeSize, Single), YStart)
-                    BorderPath.AddLine(CType(GaugeSize, Single), YStart, CType(0, Single), YStart)
+                    BorderPath.AddLine(GaugeSize, Center, GaugeSize, YStart)
+                    BorderPath.AddLine(GaugeSize, YStart, 0, YStart)
                     BorderPath.CloseFigure()
                     MyReg.Union(New RectangleF(0, Center, GaugeSize, YStart - Center))
                 Else
                     BorderPath.StartFigure()
-                    BorderPath.AddArc(CType(0, Single), CType(0, Single), CType(GaugeSize, Single), CType(GaugeSize, Single), 270 - tDeg / 2, CType(tDeg, Single))
+                    BorderPath.AddArc(0, 0, GaugeSize, GaugeSize, 270 - tDeg / 2, tDeg)
                     BorderPath.Flatten()
                     BorderPath.CloseFigure()
                     MyReg.Union(New RectangleF(X1, Center, XEnd - X1, YEnd - Center))
@@ -416,7 +415,6 @@ Imports System.ComponentModel
         MyMatrix.Dispose()
         ClipPath.Dispose()
         BorderPath.Dispose()
-        MyGreyPen.Dispose()
         MyTickPen.Dispose()
         MyRedTickPen.Dispose()
         MyBrush.Dispose()
@@ -1005,7 +1003,7 @@ Imports System.ComponentModel
             If myPointerBitmap IsNot Nothing Then
                 ' Pure magenta pixels become transparent; this changes the bitmap that was
                 ' passed in.
-                myPointerBitmap.MakeTransparent(Color.FromArgb(&HFF, &H0, &HFF))
+                myPointerBitmap.MakeTransparent(Color.Magenta)
             End If
             NotifyPropertyChanged("PointerBitmap")
             Me.Invalidate()
@@ -1092,11 +1090,8 @@ Imports System.ComponentModel
         Dim MyGraphics As Graphics = e.Graphics
         Dim MyMatrix As Drawing2D.Matrix
         Dim X, Y As Single
-        Dim MyTickPen, MyGreyPen As Pen
         Dim MyBrush As SolidBrush
 
-        MyGreyPen = New Pen(Me.ForeColor)
-        MyTickPen = New Pen(myTickColor, myTickWidth)
         MyBrush = New SolidBrush(Me.ForeColor)
         MyMatrix = New Drawing2D.Matrix()
         MyGraphics.InterpolationMode = InterpolationMode.HighQualityBicubic
@@ -1176,7 +1171,6 @@ Imports System.ComponentModel
                 X = Center - Center * Math.Abs(myPointerEnd)
                 Y = Center - Center * Math.Abs(MyOtherStart)
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim ArcMask As New Region
@@ -1198,7 +1192,6 @@ Imports System.ComponentModel
                 MyGraphics.FillRegion(ArcBrush, ArcMask)
 
             End If
-            HMBound.Dispose()
             Path.Dispose()
             ArcMask.Dispose()
 
@@ -1222,7 +1215,6 @@ Imports System.ComponentModel
                 Y = Center - Center * Math.Abs(myPointerStart)
                 StartIsInner = False
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim ArcMask As New Region
@@ -1287,7 +1279,6 @@ Imports System.ComponentModel
                 MyGraphics.FillRegion(ShadeBrush, ArcMask)
                 ShadeBrush.Dispose()
             End If
-            HMBound.Dispose()
             Path.Dispose()
             ArcMask.Dispose()
         ElseIf myPointerStyle = PointerStyleType.ShadedRadial Then
@@ -1310,7 +1301,6 @@ Imports System.ComponentModel
                 X = Center - Center * Math.Abs(myPointerEnd)
                 Y = Center - Center * Math.Abs(myPointerStart)
             End If
-            Dim HMBound As Region = New Region(New Rectangle(0, 0, GaugeSize, GaugeSize))
 
             Dim Path As New System.Drawing.Drawing2D.GraphicsPath
             Dim MyColor As Color
@@ -1359,7 +1349,6 @@ Imports System.ComponentModel
                 pn.Dispose()
                 ShadeBrush.Dispose()
             End If
-            HMBound.Dispose()
             Path.Dispose()
 
         ElseIf myPointerStyle = PointerStyleType.Bitmap Then
@@ -1414,8 +1403,6 @@ Imports System.ComponentModel
         End If
 
         MyGraphics.TranslateTransform(myGaugeOffset.Width, myGaugeOffset.Height)
-        MyGreyPen.Dispose()
-        MyTickPen.Dispose()
         MyBrush.Dispose()
         MyMatrix.Dispose()
     End Sub
