@@ -140,7 +140,7 @@ Public Class Form1
     ''' </summary>
     Private Sub ArcGauge1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArcGauge1.ValueChanged
         ' \ is integer division, so the inner gauge moves in whole hundreds: 1250 gives 12, and
-        ' Gauge2_ValueChanged shows that as "1,200 m".
+        ' ArcGauge2_ValueChanged shows that as "1,200 m".
         ArcGauge2.Value = CSng(sender.Value \ 100)  'to show inside secondarly gauge
         'optional automatic offset
         If chkAutoOffset.Checked Then ArcGauge1.SweepOffset = ArcGauge1.Sweep / 2 - ArcGauge1.Value / ArcGauge1.Range * ArcGauge1.Sweep
@@ -151,15 +151,15 @@ Public Class Form1
             ' \ on Long truncates toward zero, so this counts whole ranges: Value 820 with Range
             ' 350 gives 2, and anything from -349 to 349 gives 0. Range must round to a nonzero
             ' whole number or the division throws.
-            Dim twohnd As Single = CLng(ArcGauge1.Value) \ CLng(ArcGauge1.Range)
+            Dim WholeRanges As Single = CLng(ArcGauge1.Value) \ CLng(ArcGauge1.Range)
             ' With the numbers above RangeOffset becomes 2 * 350 = 700, always a whole multiple of
             ' Range.
-            ArcGauge1.RangeOffset = twohnd * ArcGauge1.Range
+            ArcGauge1.RangeOffset = WholeRanges * ArcGauge1.Range
         End If
 
     End Sub
 
-    Private Sub ArcGauge1_ControlPropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles ArcGauge1.PropertyChanged
+    Private Sub ArcGauge1_PropertyChanged(ByVal sender As Object, ByVal e As System.ComponentModel.PropertyChangedEventArgs) Handles ArcGauge1.PropertyChanged
         ' The property named in the event is read back by name at run time. A property that
         ' returns Nothing would make ToString throw NullReferenceException.
         txtPropGet.Text = CallByName(ArcGauge1, e.PropertyName, CallType.Get).ToString
@@ -181,12 +181,12 @@ Public Class Form1
 
 #Region "Text and color handling"
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtControlText.TextChanged
+    Private Sub txtControlText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtControlText.TextChanged
         ArcGauge1.Text = txtControlText.Text
         ArcGauge1.Refresh()
     End Sub
 
-    Private Sub cmdForecolor_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdForecolor.Click
+    Private Sub cmdForecolor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdForecolor.Click
         Dim ForeCol As New ColorDialog()
         ForeCol.Color = ArcGauge1.ForeColor
         ' Any result but Cancel applies the colour; the button's flat border then acts as a swatch
@@ -356,8 +356,8 @@ Public Class Form1
             ArcGauge1.PointerStyle = ArcGauge.ArcGauge.PointerStyleType.Line
             ' SelectedIndex is -1 when nothing is selected, and Items(-1) would throw.
             If lstPointerEndCap.SelectedIndex >= 0 Then
-                For Each ENUMlnCNST As Drawing2D.LineCap In [Enum].GetValues(GetType(Drawing2D.LineCap))
-                    If ENUMlnCNST.ToString = lstPointerEndCap.Items(lstPointerEndCap.SelectedIndex) Then ArcGauge1.PointerEndCap = ENUMlnCNST
+                For Each EndCap As Drawing2D.LineCap In [Enum].GetValues(GetType(Drawing2D.LineCap))
+                    If EndCap.ToString = lstPointerEndCap.Items(lstPointerEndCap.SelectedIndex) Then ArcGauge1.PointerEndCap = EndCap
                 Next
             End If
         End If
@@ -366,7 +366,6 @@ Public Class Form1
     Private PointerProportion As Double
     Private Sub GetPointerProportion(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If ArcGauge1.PointerEndCap = Drawing2D.LineCap.Custom And PointerProportion <> 0 Then
-            Dim currSize As Single = ArcGauge1.ClientSize.Width
             ArcGauge1.PointerWidth = CInt(ArcGauge1.DisplaySize / PointerProportion)
         End If
 
@@ -382,7 +381,7 @@ Public Class Form1
 
 
     Private Sub TrackBarSweep_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarSweep.Scroll
-        ArcGauge1.Sweep = CSng(TrackBarSweep.Value)
+        ArcGauge1.Sweep = TrackBarSweep.Value
     End Sub
 
     Private Sub trackBarSweep_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarSweep.ValueChanged
@@ -390,21 +389,21 @@ Public Class Form1
     End Sub
 
     Private Sub TrackBarSweepOffset_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBarSweepOffset.Scroll
-        ArcGauge1.SweepOffset = CSng(TrackBarSweepOffset.Value)
+        ArcGauge1.SweepOffset = TrackBarSweepOffset.Value
     End Sub
     Private Sub trackBarSweepOffset_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarSweepOffset.ValueChanged
         txtSweepOffset.Text = TrackBarSweepOffset.Value.ToString()
     End Sub
 
-    Private Sub nudPointerEnd_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudPointerEnd.ValueChanged
+    Private Sub nudPointerEnd_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudPointerEnd.ValueChanged
         ArcGauge1.PointerEnd = Convert.ToInt32(nudPointerEnd.Value)
     End Sub
 
-    Private Sub nudPointerStart_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudPointerStart.ValueChanged
+    Private Sub nudPointerStart_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudPointerStart.ValueChanged
         ArcGauge1.PointerStart = Convert.ToInt32(nudPointerStart.Value)
     End Sub
 
-    Private Sub TrackBarPointerWidth_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudPointerWidth.ValueChanged
+    Private Sub nudPointerWidth_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudPointerWidth.ValueChanged
         ArcGauge1.PointerWidth = Convert.ToInt32(nudPointerWidth.Value)
     End Sub
 
@@ -412,7 +411,7 @@ Public Class Form1
         ' Range is a divisor in ArcGauge1_ValueChanged and ChkSweepMode_CheckedChanged, so 0 is
         ' skipped and the gauge keeps its previous range while the text box shows 0.
         If TrackBarRange.Value <> 0 Then
-            ArcGauge1.Range = CSng(TrackBarRange.Value)
+            ArcGauge1.Range = TrackBarRange.Value
         End If
     End Sub
 
@@ -421,7 +420,7 @@ Public Class Form1
     End Sub
 
     Private Sub TrackBarRangeOffset_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarRangeOffset.Scroll
-        ArcGauge1.RangeOffset = CSng(TrackBarRangeOffset.Value)
+        ArcGauge1.RangeOffset = TrackBarRangeOffset.Value
     End Sub
     Private Sub trackBarRangeOffset_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarRangeOffset.ValueChanged
         txtRangeOffset.Text = TrackBarRangeOffset.Value.ToString()
@@ -429,7 +428,7 @@ Public Class Form1
 
     ' These methods are for a trackBarRedZone track bar.
     Private Sub TrackBarRedZone_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarRedZone.Scroll
-        ArcGauge1.RedZone = CSng(TrackBarRedZone.Value)
+        ArcGauge1.RedZone = TrackBarRedZone.Value
         txtRedZone.Text = TrackBarRedZone.Value.ToString()
     End Sub
 
@@ -471,7 +470,7 @@ Public Class Form1
         ArcGauge1.TickTextTop = Convert.ToInt32(nudTextTop.Value)
     End Sub
 
-    Private Sub nudTickWidth_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudTickWidth.ValueChanged
+    Private Sub nudTickWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudTickWidth.ValueChanged
         ArcGauge1.TickWidth = Convert.ToInt32(nudTickWidth.Value)
     End Sub
 
@@ -486,7 +485,7 @@ Public Class Form1
         If ChkSweepMode.Checked Then
             Timer1.Enabled = True
         Else
-            ArcGauge1.Value = CSng(trackBarValue.Value)
+            ArcGauge1.Value = trackBarValue.Value
         End If
     End Sub
     Private Sub trackBarValue_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trackBarValue.ValueChanged
@@ -557,7 +556,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Gauge2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArcGauge2.ValueChanged
+    Private Sub ArcGauge2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ArcGauge2.ValueChanged
         ' "##,000" forces at least three digits with a group separator: 1200 gives "1,200 m" and 0
         ' gives "000 m".
         lblGauge2.Text = Format(ArcGauge2.Value * 100, "##,000 m")
@@ -644,11 +643,11 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudClipBorder.ValueChanged
+    Private Sub nudClipBorder_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudClipBorder.ValueChanged
         ArcGauge1.ClipBorder = Convert.ToInt32(nudClipBorder.Value)
     End Sub
 
-    Private Sub nuudBorderWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudBorderWidth.ValueChanged
+    Private Sub nudBorderWidth_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudBorderWidth.ValueChanged
         ArcGauge1.BorderWidth = Convert.ToInt32(nudBorderWidth.Value)
     End Sub
 End Class
