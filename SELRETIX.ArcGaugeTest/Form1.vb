@@ -81,15 +81,19 @@ Public Class Form1
         lstPointerEndCap.Items.Add("Flag")
         lstPointerEndCap.Items.Add("ShadedLinear")
         lstPointerEndCap.Items.Add("ShadedRadial")
+        ' Taken first: selecting a cap entry below sets the gauge's PointerStyle back to Line.
+        Dim SavedStyle As ArcGauge.ArcGauge.PointerStyleType = ArcGauge1.PointerStyle
         For i As Integer = 0 To lstPointerEndCap.Items.Count - 1
             ' Matching is by text. Setting SelectedIndex raises SelectedIndexChanged, which writes
-            ' the cap back to the gauge.
+            ' the cap back to the gauge and sets its PointerStyle to Line.
             If lstPointerEndCap.Items.Item(i) = ArcGauge1.PointerEndCap.ToString Then lstPointerEndCap.SelectedIndex = i
         Next
         ' A saved LineCap.Custom prints as "Custom", which no entry spells, so it falls to index 9
         ' and the Custom Filled cap is rebuilt. Only the LineCap value is bound to the settings,
         ' not the cap shape.
         If lstPointerEndCap.SelectedIndex = -1 Then lstPointerEndCap.SelectedIndex = 9
+        ' Any other style is restored by selecting the entry from 13 onward that spells it.
+        If SavedStyle <> ArcGauge.ArcGauge.PointerStyleType.Line Then lstPointerEndCap.SelectedItem = SavedStyle.ToString
         Dim x As ArcGauge.ArcGauge.GaugeSizeMode
         ' Filling from the enum keeps the list text equal to ToString, which the match below and
         ' lstSizeMode_SelectedIndexChanged depend on.

@@ -230,6 +230,7 @@ Public Class TesterTests
         Control(Of CheckBox)("chkShowInner").Checked = True
         Control(Of ListBox)("lstSizeMode").SelectedItem = "Height"
         Control(Of ListBox)("lstClipMode").SelectedItem = "Sector"
+        Control(Of ListBox)("lstPointerEndCap").SelectedItem = "Band"
         Window.Close()
         Settings.Reload()
         Start()
@@ -238,6 +239,8 @@ Public Class TesterTests
         Assert.True(Control(Of CheckBox)("chkShowInner").Checked)
         Assert.Equal(ArcGauge.GaugeSizeMode.Height, Gauge.SizeMode)
         Assert.Equal("Sector", Control(Of ListBox)("lstClipMode").SelectedItem)
+        Assert.Equal(ArcGauge.PointerStyleType.Band, Gauge.PointerStyle)
+        Assert.Equal("Band", Control(Of ListBox)("lstPointerEndCap").SelectedItem)
     End Sub
 
     <Fact>
